@@ -79,15 +79,15 @@ Public Class Cerca
 
     End Sub
 
-    Private Sub CMBregione_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CMBregione.MouseClick
+    Private Sub CMBregione_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBregione.DropDown
         Riempe_tendine_da_DB_Comuni(1)
     End Sub
 
-    Private Sub CMBprovincia_Mouseclick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBprovincia.MouseClick
+    Private Sub CMBprovincia_Mouseclick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBprovincia.DropDown
         Riempe_tendine_da_DB_Comuni(2)
     End Sub
 
-    Private Sub CMBcomune_mouseclick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBcomune.MouseClick
+    Private Sub CMBcomune_mouseclick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBcomune.DropDown
         Riempe_tendine_da_DB_Comuni(3)
     End Sub
 

@@ -51,6 +51,114 @@ Module ModuleDB
     ''' </summary>
     Public myuni As Integer
 
+    ''' <summary>
+    ''' File name of the current database in the program's folder; "nd" until one is chosen.
+    ''' </summary>
+    Public currdb As String = "nd"
+    ' ISTAT province and municipality codes of the current database, and their names.
+    Public mypro, mycom, mytpro, mytcom As String
+    Public myid As Integer
+    ' "Genera" creates the chosen municipality's database, "Seleziona" opens a listed one.
+    Public CercaCosa As String
+    ' Decimal separators: the one typed by the user and the system's, read by toval.
+    Public sepc As String = ","
+    Public sepsys As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+    ' Tables that the program reads: a database without one of them is old or damaged.
+    Private ReadOnly tabelleDB As String() = {"ANA_Comuni", "Limiti", "Metadati", "Sito_Puntuale", "Sito_lineare",
+        "Indagini_puntuali", "Indagini_lineari", "Parametri_puntuali", "Parametri_lineari", "Curve", "des_tipo_coor",
+        "des_tipo_quota", "DES_classe_indagine", "DES_tipo_indagine", "DES_parametri", "ANA_Parametri",
+        "DES_strati_lito", "DES_aff_misura"}
+
+    ''' <summary>
+    ''' Sets myconn to the Jet connection string of currdb in the program's folder, and myobjconn to a
+    ''' new, closed connection on it.
+    ''' </summary>
+    Public Sub OpenDB()
+        myconn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(Application.StartupPath, currdb)
+        myobjconn = New OleDbConnection(myconn)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the query on myobjconn into myobjreader, opening the connection when it is closed. On
+    ''' failure the error is shown and False is returned.
+    ''' </summary>
+    Public Function seleDB(ByVal myquery As String) As Boolean
+        Try
+            If myobjreader IsNot Nothing Then myobjreader.Close()
+            If myobjconn.State = ConnectionState.Closed Then myobjconn.Open()
+            Dim mycmd As New OleDbCommand(myquery, myobjconn)
+            myobjreader = mycmd.ExecuteReader()
+            Return True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' True when the current database cannot be opened.
+    ''' </summary>
+    Public Function OpenDBcheck() As Boolean
+        Call OpenDB()
+        Try
+            myobjconn.Open()
+            myobjconn.Close()
+            Return False
+        Catch ex As Exception
+            Return True
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' True when the current database lacks one of the tables that the program reads.
+    ''' </summary>
+    Public Function verificaDB() As Boolean
+        verificaDB = False
+        Try
+            myobjconn.Open()
+            For Each tabella As String In tabelleDB
+                Dim mycmd As New OleDbCommand("SELECT * FROM " & tabella & " WHERE 1 = 0", myobjconn)
+                mycmd.ExecuteReader().Close()
+            Next
+        Catch ex As Exception
+            verificaDB = True
+        End Try
+        myobjconn.Close()
+    End Function
+
+    ''' <summary>
+    ''' Creates the database of municipality mypro/mycom as a copy of the empty template and makes it
+    ''' the current one.
+    ''' </summary>
+    Public Sub GeneraDB()
+        currdb = "CdI_Tabelle_" & mypro & mycom & ".mdb"
+        IO.File.Copy(IO.Path.Combine(Application.StartupPath, "CdI_Tabelle.mdb"), IO.Path.Combine(Application.StartupPath, currdb))
+    End Sub
+
+    ''' <summary>
+    ''' Sets mytpro and mytcom, the province and municipality names of mypro and mycom.
+    ''' </summary>
+    Public Sub SetValCurrDB()
+        Call OpenDB()
+        myobjconn.Open()
+        Dim mycmd As New OleDbCommand("SELECT Provincia, Comune FROM ANA_Comuni WHERE CodISTATPro = ? AND CodISTATCom = ?", myobjconn)
+        mycmd.Parameters.AddWithValue("?", mypro)
+        mycmd.Parameters.AddWithValue("?", mycom)
+        myobjreader = mycmd.ExecuteReader()
+        If myobjreader.Read() Then
+            mytpro = myobjreader.GetString(0)
+            mytcom = myobjreader.GetString(1)
+        End If
+        myobjconn.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The number text with the system's decimal separator written as a comma, as tovaldot expects.
+    ''' </summary>
+    Public Function una_vir(ByVal mystr As String) As String
+        Return Replace(mystr, sepsys, ",")
+    End Function
+
     'subroutine che carica il dataset tabella pertinente al sito (punto o linea)
     'in base alla chiave primaria prikey_spu (visualizza la lista dei siti)
     Public Sub set_siti()
@@ -1289,12 +1397,12 @@ Module ModuleDB
             ' A zero in any limit means the administration step has not set the ranges.
             If minp = 0 Or maxp = 0 Or minl = 0 Or maxl = 0 Then
                 MsgBox("I limiti di chiave non sono stati impostati, fare prima l'operazione di amministrazione")
-                mymaxid = -999
+                myid = -999
                 Exit Sub
             End If
         Else
             MsgBox("Errore nella lettura dei Limiti di chiave")
-            mymaxid = -999
+            myid = -999
             Exit Sub
         End If
         If tiposito = "P" Then

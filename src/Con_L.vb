@@ -1,0 +1,171 @@
+Imports System.Data.OleDb
+
+''' <summary>
+''' Line sites, their investigations and parameters. The work is done by the routines of ModuleDB
+''' with myPL = "L"; inuller = 1 marks changes made by code, which the handlers ignore.
+''' </summary>
+Public Class Con_L
+
+    Private Sub Con_L_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        carica_form()
+    End Sub
+
+    ' Con_P shares ModuleDB's routines and globals: coming back from it reloads this form's data.
+    Private Sub Con_L_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If myPL = "P" Then carica_form()
+    End Sub
+
+    Private Sub carica_form()
+        myPL = "L"
+        OpenDB()
+        caricaCBmodcoor()
+        caricaCBclaInd()
+        caricaCBvalore()
+        caricaCBattmis()
+        set_siti()
+        carica_lista_siti(0)
+        set_inda()
+        carica_lista_inda(0)
+        carica_para()
+        inuller = 0
+    End Sub
+
+    Private Sub carica_para()
+        set_para()
+        carica_lista_para(0)
+    End Sub
+
+    '*** Liste: il record scelto diventa quello corrente e si ricaricano i livelli sottostanti
+    Private Sub LBsiti_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LBsiti.SelectedIndexChanged
+        If inuller <> 0 Or LBsiti.SelectedIndex < 0 Then Exit Sub
+        bs_siti.Position = bs_siti.Find("id_sln", LBsiti.Text)
+        set_sitip_obj()
+        set_inda()
+        carica_lista_inda(0)
+        carica_para()
+        inuller = 0
+    End Sub
+
+    Private Sub LBinda_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LBinda.SelectedIndexChanged
+        If inuller <> 0 Or LBinda.SelectedIndex < 0 Then Exit Sub
+        bs_inda.Position = bs_inda.Find("id_indln", LBinda.Text)
+        set_indap_obj()
+        carica_para()
+        inuller = 0
+    End Sub
+
+    Private Sub LBpara_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LBpara.SelectedIndexChanged
+        If inuller <> 0 Or LBpara.SelectedIndex < 0 Then Exit Sub
+        bs_para.Position = bs_para.Find("id_parln", LBpara.Text)
+        set_parap_obj()
+        inuller = 0
+    End Sub
+
+    '*** Combo: il codice scelto va nella casella di sola lettura che rappresentano
+    Private Sub CBmodcoor_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBmodcoor.SelectedIndexChanged
+        If inuller = 0 And CBmodcoor.SelectedIndex > -1 Then mod_identcoord.Text = CBmodcoor.SelectedValue
+    End Sub
+
+    Private Sub CBclaInd_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBclaInd.SelectedIndexChanged
+        If inuller <> 0 Or CBclaInd.SelectedIndex < 0 Then Exit Sub
+        classe_ind.Text = CBclaInd.SelectedValue
+        tipo_ind.Text = ""
+        caricaCBtipInd()
+        caricaCBtipPar()
+        inuller = 0
+    End Sub
+
+    Private Sub CBtipInd_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBtipInd.SelectedIndexChanged
+        If inuller <> 0 Or CBtipInd.SelectedIndex < 0 Then Exit Sub
+        tipo_ind.Text = CBtipInd.SelectedValue
+        caricaCBtipPar()
+        inuller = 0
+    End Sub
+
+    Private Sub CBtipPar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBtipPar.SelectedIndexChanged
+        If inuller <> 0 Or CBtipPar.SelectedIndex < 0 Then Exit Sub
+        tipo_par.Text = CBtipPar.SelectedValue
+        inuller = 1
+        CBbounds.SelectedIndex = CBtipPar.SelectedIndex
+        umis.Text = u_mis("L")
+        CBvalore.Visible = (tipo_par.Text = "L" Or tipo_par.Text = "LID")
+        valore.Visible = Not CBvalore.Visible
+        inuller = 0
+    End Sub
+
+    Private Sub CBvalore_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBvalore.SelectedIndexChanged
+        If inuller = 0 And CBvalore.SelectedIndex > -1 Then valore.Text = CBvalore.SelectedValue
+    End Sub
+
+    Private Sub CBattmis_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBattmis.SelectedIndexChanged
+        If inuller = 0 And CBattmis.SelectedIndex > -1 Then attend_mis.Text = CBattmis.SelectedValue
+    End Sub
+
+    Private Sub dp_siti_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dp_siti.ValueChanged
+        If inuller = 0 Then data_sito.Text = dp_siti.Text
+    End Sub
+
+    Private Sub dp_inda_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dp_inda.ValueChanged
+        If inuller = 0 Then data_ind.Text = dp_inda.Text
+    End Sub
+
+    Private Sub dp_para_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dp_para.ValueChanged
+        If inuller = 0 Then data_par.Text = dp_para.Text
+    End Sub
+
+    '*** Nuovi record
+    Friend Sub BTTnuovo_sito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_sito.Click
+        controlla_maxid("L")
+        If myid = -999 Then Exit Sub
+        bs_siti.AddNew()
+        carica_pkey_spu()
+        set_sitip_obj()
+        Panel1.Enabled = True
+        inuller = 0
+    End Sub
+
+    Private Sub BTTnuovo_inda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_inda.Click
+        bs_inda.AddNew()
+        carica_pkey_indpu()
+        set_indap_obj()
+        Panel3.Enabled = True
+        inuller = 0
+    End Sub
+
+    Private Sub BTTnuovo_para_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_para.Click
+        bs_para.AddNew()
+        carica_pkey_parpu()
+        set_parap_obj()
+        Panel4.Enabled = True
+        inuller = 0
+    End Sub
+
+    '*** Salvataggio di ogni livello con il suo adapter
+    Private Sub BTTsalva_sito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_sito.Click
+        bs_siti.EndEdit()
+        cmdB_siti = New OleDbCommandBuilder(da_siti)
+        da_siti.Update(ds_siti, bs_siti.DataMember)
+        carica_lista_siti(0)
+        inuller = 0
+    End Sub
+
+    Private Sub BTTsalva_inda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_inda.Click
+        bs_inda.EndEdit()
+        cmdB_inda = New OleDbCommandBuilder(da_inda)
+        da_inda.Update(ds_inda, bs_inda.DataMember)
+        carica_lista_inda(0)
+        inuller = 0
+    End Sub
+
+    Private Sub BTTsalva_para_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_para.Click
+        Dim mycheck As Boolean
+        check_top_bottom(mycheck, "L", CBclaInd.Text, CBtipInd.Text, CBtipPar.Text)
+        If mycheck Then Exit Sub
+        bs_para.EndEdit()
+        cmdB_para = New OleDbCommandBuilder(da_para)
+        da_para.Update(ds_para, bs_para.DataMember)
+        carica_lista_para(0)
+        inuller = 0
+    End Sub
+
+End Class
