@@ -86,6 +86,10 @@ Module Runner
                            End Sub
         t.Start()
         apri()
+        If t.Enabled Then
+            t.Stop()
+            Throw New Exception("Il dialogo non si è aperto")
+        End If
         If errore IsNot Nothing Then Throw New Exception("Nel dialogo", errore)
     End Sub
 
