@@ -118,6 +118,7 @@ Public Class Con_L
         controlla_maxid("L")
         If myid = -999 Then Exit Sub
         bs_siti.AddNew()
+        bs_siti.MoveLast()
         carica_pkey_spu()
         set_sitip_obj()
         Panel1.Enabled = True
@@ -126,6 +127,7 @@ Public Class Con_L
 
     Private Sub BTTnuovo_inda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_inda.Click
         bs_inda.AddNew()
+        bs_inda.MoveLast()
         carica_pkey_indpu()
         set_indap_obj()
         Panel3.Enabled = True
@@ -134,6 +136,7 @@ Public Class Con_L
 
     Private Sub BTTnuovo_para_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_para.Click
         bs_para.AddNew()
+        bs_para.MoveLast()
         carica_pkey_parpu()
         set_parap_obj()
         Panel4.Enabled = True
@@ -142,7 +145,7 @@ Public Class Con_L
 
     '*** Salvataggio di ogni livello con il suo adapter
     Private Sub BTTsalva_sito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_sito.Click
-        bs_siti.EndEdit()
+        scrivi_campi(bs_siti)
         cmdB_siti = New OleDbCommandBuilder(da_siti)
         da_siti.Update(ds_siti, bs_siti.DataMember)
         carica_lista_siti(0)
@@ -150,7 +153,7 @@ Public Class Con_L
     End Sub
 
     Private Sub BTTsalva_inda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_inda.Click
-        bs_inda.EndEdit()
+        scrivi_campi(bs_inda)
         cmdB_inda = New OleDbCommandBuilder(da_inda)
         da_inda.Update(ds_inda, bs_inda.DataMember)
         carica_lista_inda(0)
@@ -161,7 +164,7 @@ Public Class Con_L
         Dim mycheck As Boolean
         check_top_bottom(mycheck, "L", CBclaInd.Text, CBtipInd.Text, CBtipPar.Text)
         If mycheck Then Exit Sub
-        bs_para.EndEdit()
+        scrivi_campi(bs_para)
         cmdB_para = New OleDbCommandBuilder(da_para)
         da_para.Update(ds_para, bs_para.DataMember)
         carica_lista_para(0)

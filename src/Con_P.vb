@@ -135,6 +135,7 @@ Public Class Con_P
         controlla_maxid("P")
         If myid = -999 Then Exit Sub
         bs_siti.AddNew()
+        bs_siti.MoveLast()
         carica_pkey_spu()
         set_sitip_obj()
         Panel1.Enabled = True
@@ -143,6 +144,7 @@ Public Class Con_P
 
     Private Sub BTTnuovo_inda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_inda.Click
         bs_inda.AddNew()
+        bs_inda.MoveLast()
         carica_pkey_indpu()
         set_indap_obj()
         Panel3.Enabled = True
@@ -151,6 +153,7 @@ Public Class Con_P
 
     Private Sub BTTnuovo_para_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_para.Click
         bs_para.AddNew()
+        bs_para.MoveLast()
         carica_pkey_parpu()
         set_parap_obj()
         Panel4.Enabled = True
@@ -159,6 +162,7 @@ Public Class Con_P
 
     Private Sub BTTnuovo_curv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTnuovo_curv.Click
         bs_curv.AddNew()
+        bs_curv.MoveLast()
         carica_pkey_curve()
         Panel6.Enabled = True
         inuller = 0
@@ -166,7 +170,7 @@ Public Class Con_P
 
     '*** Salvataggio di ogni livello con il suo adapter
     Private Sub BTTsalva_sito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_sito.Click
-        bs_siti.EndEdit()
+        scrivi_campi(bs_siti)
         cmdB_siti = New OleDbCommandBuilder(da_siti)
         da_siti.Update(ds_siti, bs_siti.DataMember)
         carica_lista_siti(0)
@@ -177,7 +181,7 @@ Public Class Con_P
         Dim mycheck As Boolean
         check_top_bottom(mycheck, "P", CBclaInd.Text, CBtipInd.Text)
         If mycheck Then Exit Sub
-        bs_inda.EndEdit()
+        scrivi_campi(bs_inda)
         cmdB_inda = New OleDbCommandBuilder(da_inda)
         da_inda.Update(ds_inda, bs_inda.DataMember)
         carica_lista_inda(0)
@@ -190,7 +194,7 @@ Public Class Con_P
         If mycheck Then Exit Sub
         check_top_bottom(mycheck, "P", CBclaInd.Text, CBtipInd.Text, CBtipPar.Text)
         If mycheck Then Exit Sub
-        bs_para.EndEdit()
+        scrivi_campi(bs_para)
         cmdB_para = New OleDbCommandBuilder(da_para)
         da_para.Update(ds_para, bs_para.DataMember)
         carica_lista_para(0)
@@ -198,7 +202,7 @@ Public Class Con_P
     End Sub
 
     Private Sub BTTsalva_curv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_curv.Click
-        bs_curv.EndEdit()
+        scrivi_campi(bs_curv)
         cmdB_curv = New OleDbCommandBuilder(da_curv)
         da_curv.Update(ds_curv, bs_curv.DataMember)
         carica_lista_curve(0)

@@ -153,6 +153,20 @@ Module ModuleDB
     End Sub
 
     ''' <summary>
+    ''' Writes the boxes bound to bs, typed or filled by code, into its current row and ends the edit.
+    ''' A box whose text does not fit its column, such as an empty number, leaves the column as it is.
+    ''' </summary>
+    Public Sub scrivi_campi(ByVal bs As BindingSource)
+        For Each b As Binding In bs.CurrencyManager.Bindings
+            Try
+                b.WriteValue()
+            Catch ex As Exception
+            End Try
+        Next
+        bs.EndEdit()
+    End Sub
+
+    ''' <summary>
     ''' The number text with the system's decimal separator written as a comma, as tovaldot expects.
     ''' </summary>
     Public Function una_vir(ByVal mystr As String) As String

@@ -10,4 +10,14 @@ Public Class main
         Metadati.Dispose()
     End Sub
 
+    Private Sub TSBsito_P_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBsito_P.Click
+        Con_P.Show()
+    End Sub
+
+    ' The form opens with a new point site started.
+    Private Sub TSinsSP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSinsSP.Click
+        Con_P.Show()
+        Con_P.BTTnuovo_sito_Click(sender, e)
+    End Sub
+
 End Class

@@ -18,6 +18,8 @@ Module Runner
         Dim passati, falliti As Integer
         For Each t As Type In GetType(Runner).Assembly.GetTypes().Where(Function(x) x.Name.EndsWith("Tests"))
             For Each m As MethodInfo In t.GetMethods(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
+                ' An argument runs only the tests whose name holds it.
+                If Environment.GetCommandLineArgs().Length > 1 AndAlso Not (t.Name & "." & m.Name).Contains(Environment.GetCommandLineArgs()(1)) Then Continue For
                 Nuovo()
                 Try
                     m.Invoke(Activator.CreateInstance(t), Nothing)
@@ -102,7 +104,7 @@ Module Runner
     Public Sub Scegli(ByVal combo As ComboBox, ByVal testo As String)
         Apri(combo)
         combo.SelectedIndex = combo.FindStringExact(testo)
-        If combo.SelectedIndex < 0 Then Throw New Exception(testo & " non è in " & combo.Name)
+        If combo.SelectedIndex < 0 Then Throw New Exception(testo & " non è in " & combo.Name & ": " & String.Join("/", combo.Items.Cast(Of Object).Select(Function(x) combo.GetItemText(x))) & " DM=" & combo.DisplayMember)
     End Sub
 
     Public Sub Uguale(ByVal atteso As Object, ByVal valore As Object, Optional ByVal cosa As String = "")
