@@ -20,4 +20,14 @@ Public Class main
         Con_P.BTTnuovo_sito_Click(sender, e)
     End Sub
 
+    Private Sub TSBsito_L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBsito_L.Click
+        Con_L.Show()
+    End Sub
+
+    ' The form opens with a new line site started.
+    Private Sub TSinsSL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSinsSL.Click
+        Con_L.Show()
+        Con_L.BTTnuovo_sito_Click(sender, e)
+    End Sub
+
 End Class
