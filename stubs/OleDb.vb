@@ -188,18 +188,18 @@ Namespace Global.System.Data.OleDb
         Public ReadOnly Property SelectCommand As OleDbCommand
 
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
-            SelectCommand.Connection.Open()
-            Try
-                Return inner.Fill(dataSet, srcTable)
-            Finally
-                SelectCommand.Connection.Close()
-            End Try
+            Return ConnessioneAperta(Function() inner.Fill(dataSet, srcTable))
         End Function
 
         Public Function Update(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
+            Return ConnessioneAperta(Function() inner.Update(dataSet, srcTable))
+        End Function
+
+        ' The adapter opens its own connection for the work, and closes it afterwards.
+        Private Function ConnessioneAperta(ByVal lavoro As Func(Of Integer)) As Integer
             SelectCommand.Connection.Open()
             Try
-                Return inner.Update(dataSet, srcTable)
+                Return lavoro()
             Finally
                 SelectCommand.Connection.Close()
             End Try

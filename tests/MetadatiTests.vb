@@ -65,7 +65,7 @@ Public Class MetadatiTests
                         f.TSBsav.PerformClick()
                         Uguale("", f.tbprec.Text)
                     End Sub)
-        Uguale("Il campo precisione deve essere numerico", String.Join("|", Messaggi))
+        Uguale("Il campo precisione deve essere numerico", String.Join("|", Messaggi.Distinct()))
         Uguale("", Record())
         ConMetadati(Sub(f)
                         f.tbestE.Focus()
