@@ -49,7 +49,7 @@ Partial Class Con_L
         Me.Label11 = New System.Windows.Forms.Label()
         Me.quota_slm = New System.Windows.Forms.TextBox()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.CBmodcoor = New System.Windows.Forms.ComboBox()
+        Me.CBmodcoor = New SoftMS.ComboLista()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.bcoord_x = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
@@ -75,11 +75,11 @@ Partial Class Con_L
         Me.Label22 = New System.Windows.Forms.Label()
         Me.id_indpuex = New System.Windows.Forms.TextBox()
         Me.Label23 = New System.Windows.Forms.Label()
-        Me.CBclaInd = New System.Windows.Forms.ComboBox()
+        Me.CBclaInd = New SoftMS.ComboLista()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.classe_ind = New System.Windows.Forms.TextBox()
         Me.Label25 = New System.Windows.Forms.Label()
-        Me.CBtipInd = New System.Windows.Forms.ComboBox()
+        Me.CBtipInd = New SoftMS.ComboLista()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.tipo_ind = New System.Windows.Forms.TextBox()
         Me.Label27 = New System.Windows.Forms.Label()
@@ -107,11 +107,11 @@ Partial Class Con_L
         Me.Label36 = New System.Windows.Forms.Label()
         Me.umis = New System.Windows.Forms.TextBox()
         Me.Label37 = New System.Windows.Forms.Label()
-        Me.CBtipPar = New System.Windows.Forms.ComboBox()
+        Me.CBtipPar = New SoftMS.ComboLista()
         Me.Label38 = New System.Windows.Forms.Label()
         Me.tipo_par = New System.Windows.Forms.TextBox()
         Me.Label39 = New System.Windows.Forms.Label()
-        Me.CBbounds = New System.Windows.Forms.ComboBox()
+        Me.CBbounds = New SoftMS.ComboLista()
         Me.Label40 = New System.Windows.Forms.Label()
         Me.valore = New System.Windows.Forms.TextBox()
         Me.Label41 = New System.Windows.Forms.Label()
@@ -129,12 +129,12 @@ Partial Class Con_L
         Me.Label47 = New System.Windows.Forms.Label()
         Me.data_par = New System.Windows.Forms.TextBox()
         Me.Label48 = New System.Windows.Forms.Label()
-        Me.CBattmis = New System.Windows.Forms.ComboBox()
+        Me.CBattmis = New SoftMS.ComboLista()
         Me.Label49 = New System.Windows.Forms.Label()
         Me.attend_mis = New System.Windows.Forms.TextBox()
         Me.Label50 = New System.Windows.Forms.Label()
         Me.note_par = New System.Windows.Forms.TextBox()
-        Me.CBvalore = New System.Windows.Forms.ComboBox()
+        Me.CBvalore = New SoftMS.ComboLista()
         Me.Panel9 = New System.Windows.Forms.Panel()
         Me.Label66 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
@@ -1155,7 +1155,7 @@ Partial Class Con_L
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents quota_slm As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents CBmodcoor As System.Windows.Forms.ComboBox
+    Friend WithEvents CBmodcoor As SoftMS.ComboLista
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents bcoord_x As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
@@ -1181,11 +1181,11 @@ Partial Class Con_L
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents id_indpuex As System.Windows.Forms.TextBox
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents CBclaInd As System.Windows.Forms.ComboBox
+    Friend WithEvents CBclaInd As SoftMS.ComboLista
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents classe_ind As System.Windows.Forms.TextBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents CBtipInd As System.Windows.Forms.ComboBox
+    Friend WithEvents CBtipInd As SoftMS.ComboLista
     Friend WithEvents Label26 As System.Windows.Forms.Label
     Friend WithEvents tipo_ind As System.Windows.Forms.TextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
@@ -1213,11 +1213,11 @@ Partial Class Con_L
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents umis As System.Windows.Forms.TextBox
     Friend WithEvents Label37 As System.Windows.Forms.Label
-    Friend WithEvents CBtipPar As System.Windows.Forms.ComboBox
+    Friend WithEvents CBtipPar As SoftMS.ComboLista
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents tipo_par As System.Windows.Forms.TextBox
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents CBbounds As System.Windows.Forms.ComboBox
+    Friend WithEvents CBbounds As SoftMS.ComboLista
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents valore As System.Windows.Forms.TextBox
     Friend WithEvents Label41 As System.Windows.Forms.Label
@@ -1235,12 +1235,12 @@ Partial Class Con_L
     Friend WithEvents Label47 As System.Windows.Forms.Label
     Friend WithEvents data_par As System.Windows.Forms.TextBox
     Friend WithEvents Label48 As System.Windows.Forms.Label
-    Friend WithEvents CBattmis As System.Windows.Forms.ComboBox
+    Friend WithEvents CBattmis As SoftMS.ComboLista
     Friend WithEvents Label49 As System.Windows.Forms.Label
     Friend WithEvents attend_mis As System.Windows.Forms.TextBox
     Friend WithEvents Label50 As System.Windows.Forms.Label
     Friend WithEvents note_par As System.Windows.Forms.TextBox
-    Friend WithEvents CBvalore As System.Windows.Forms.ComboBox
+    Friend WithEvents CBvalore As SoftMS.ComboLista
     Friend WithEvents Panel9 As System.Windows.Forms.Panel
     Friend WithEvents Label66 As System.Windows.Forms.Label
 End Class

@@ -51,11 +51,11 @@ Partial Class Con_P
         Me.Label12 = New System.Windows.Forms.Label()
         Me.indirizzo = New System.Windows.Forms.TextBox()
         Me.Label13 = New System.Windows.Forms.Label()
-        Me.CBmodcoor = New System.Windows.Forms.ComboBox()
+        Me.CBmodcoor = New SoftMS.ComboLista()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.mod_identcoord = New System.Windows.Forms.TextBox()
         Me.Label15 = New System.Windows.Forms.Label()
-        Me.CBmodquo = New System.Windows.Forms.ComboBox()
+        Me.CBmodquo = New SoftMS.ComboLista()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.modo_quota = New System.Windows.Forms.TextBox()
         Me.Label17 = New System.Windows.Forms.Label()
@@ -75,11 +75,11 @@ Partial Class Con_P
         Me.Label22 = New System.Windows.Forms.Label()
         Me.id_indpuex = New System.Windows.Forms.TextBox()
         Me.Label23 = New System.Windows.Forms.Label()
-        Me.CBclaInd = New System.Windows.Forms.ComboBox()
+        Me.CBclaInd = New SoftMS.ComboLista()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.classe_ind = New System.Windows.Forms.TextBox()
         Me.Label25 = New System.Windows.Forms.Label()
-        Me.CBtipInd = New System.Windows.Forms.ComboBox()
+        Me.CBtipInd = New SoftMS.ComboLista()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.tipo_ind = New System.Windows.Forms.TextBox()
         Me.Label27 = New System.Windows.Forms.Label()
@@ -117,13 +117,13 @@ Partial Class Con_P
         Me.Label41 = New System.Windows.Forms.Label()
         Me.tab_curve = New System.Windows.Forms.TextBox()
         Me.Label42 = New System.Windows.Forms.Label()
-        Me.CBtipPar = New System.Windows.Forms.ComboBox()
+        Me.CBtipPar = New SoftMS.ComboLista()
         Me.Label43 = New System.Windows.Forms.Label()
         Me.tipo_par = New System.Windows.Forms.TextBox()
         Me.Label44 = New System.Windows.Forms.Label()
         Me.umis = New System.Windows.Forms.TextBox()
         Me.Label45 = New System.Windows.Forms.Label()
-        Me.CBbounds = New System.Windows.Forms.ComboBox()
+        Me.CBbounds = New SoftMS.ComboLista()
         Me.Label46 = New System.Windows.Forms.Label()
         Me.pprof_top = New System.Windows.Forms.TextBox()
         Me.Label47 = New System.Windows.Forms.Label()
@@ -141,12 +141,12 @@ Partial Class Con_P
         Me.Label53 = New System.Windows.Forms.Label()
         Me.data_par = New System.Windows.Forms.TextBox()
         Me.Label54 = New System.Windows.Forms.Label()
-        Me.CBattmis = New System.Windows.Forms.ComboBox()
+        Me.CBattmis = New SoftMS.ComboLista()
         Me.Label55 = New System.Windows.Forms.Label()
         Me.attend_mis = New System.Windows.Forms.TextBox()
         Me.Label56 = New System.Windows.Forms.Label()
         Me.note_par = New System.Windows.Forms.TextBox()
-        Me.CBvalore = New System.Windows.Forms.ComboBox()
+        Me.CBvalore = New SoftMS.ComboLista()
         Me.LBCurve = New System.Windows.Forms.ListBox()
         Me.BTTnuovo_curv = New System.Windows.Forms.Button()
         Me.BTTsalva_curv = New System.Windows.Forms.Button()
@@ -1380,11 +1380,11 @@ Partial Class Con_P
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents indirizzo As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents CBmodcoor As System.Windows.Forms.ComboBox
+    Friend WithEvents CBmodcoor As SoftMS.ComboLista
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents mod_identcoord As System.Windows.Forms.TextBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents CBmodquo As System.Windows.Forms.ComboBox
+    Friend WithEvents CBmodquo As SoftMS.ComboLista
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents modo_quota As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
@@ -1404,11 +1404,11 @@ Partial Class Con_P
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents id_indpuex As System.Windows.Forms.TextBox
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    Friend WithEvents CBclaInd As System.Windows.Forms.ComboBox
+    Friend WithEvents CBclaInd As SoftMS.ComboLista
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents classe_ind As System.Windows.Forms.TextBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents CBtipInd As System.Windows.Forms.ComboBox
+    Friend WithEvents CBtipInd As SoftMS.ComboLista
     Friend WithEvents Label26 As System.Windows.Forms.Label
     Friend WithEvents tipo_ind As System.Windows.Forms.TextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
@@ -1446,13 +1446,13 @@ Partial Class Con_P
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents tab_curve As System.Windows.Forms.TextBox
     Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents CBtipPar As System.Windows.Forms.ComboBox
+    Friend WithEvents CBtipPar As SoftMS.ComboLista
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents tipo_par As System.Windows.Forms.TextBox
     Friend WithEvents Label44 As System.Windows.Forms.Label
     Friend WithEvents umis As System.Windows.Forms.TextBox
     Friend WithEvents Label45 As System.Windows.Forms.Label
-    Friend WithEvents CBbounds As System.Windows.Forms.ComboBox
+    Friend WithEvents CBbounds As SoftMS.ComboLista
     Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents pprof_top As System.Windows.Forms.TextBox
     Friend WithEvents Label47 As System.Windows.Forms.Label
@@ -1470,12 +1470,12 @@ Partial Class Con_P
     Friend WithEvents Label53 As System.Windows.Forms.Label
     Friend WithEvents data_par As System.Windows.Forms.TextBox
     Friend WithEvents Label54 As System.Windows.Forms.Label
-    Friend WithEvents CBattmis As System.Windows.Forms.ComboBox
+    Friend WithEvents CBattmis As SoftMS.ComboLista
     Friend WithEvents Label55 As System.Windows.Forms.Label
     Friend WithEvents attend_mis As System.Windows.Forms.TextBox
     Friend WithEvents Label56 As System.Windows.Forms.Label
     Friend WithEvents note_par As System.Windows.Forms.TextBox
-    Friend WithEvents CBvalore As System.Windows.Forms.ComboBox
+    Friend WithEvents CBvalore As SoftMS.ComboLista
     Friend WithEvents LBCurve As System.Windows.Forms.ListBox
     Friend WithEvents BTTnuovo_curv As System.Windows.Forms.Button
     Friend WithEvents BTTsalva_curv As System.Windows.Forms.Button

@@ -588,7 +588,7 @@ Module ModuleDB
                 ' through the combo.
                 Con_P.mod_identcoord.ReadOnly = True
             Else
-                Con_P.CBmodcoor.SelectedIndex = -1
+                Con_P.CBmodcoor.Text = ""
                 Con_P.mod_identcoord.ReadOnly = True
             End If
             If Con_P.modo_quota.Text <> "" Then
@@ -600,7 +600,7 @@ Module ModuleDB
                 Con_P.CBmodquo.SelectedIndex = ml
                 Con_P.modo_quota.ReadOnly = True
             Else
-                Con_P.CBmodquo.SelectedIndex = -1
+                Con_P.CBmodquo.Text = ""
                 Con_P.modo_quota.ReadOnly = True
             End If
             If Con_P.data_sito.Text <> "" Then
@@ -619,7 +619,7 @@ Module ModuleDB
                 Con_L.CBmodcoor.SelectedIndex = ml
                 Con_L.mod_identcoord.ReadOnly = True
             Else
-                Con_L.CBmodcoor.SelectedIndex = -1
+                Con_L.CBmodcoor.Text = ""
                 Con_L.mod_identcoord.ReadOnly = True
             End If
 
@@ -648,7 +648,7 @@ Module ModuleDB
                 ' editable.
                 If ml > -1 Then Con_P.CBclaInd.Enabled = False
             Else
-                Con_P.CBclaInd.SelectedIndex = -1
+                Con_P.CBclaInd.Text = ""
             End If
             'inserimento valori dipo indagine
             caricaCBtipInd()
@@ -660,7 +660,7 @@ Module ModuleDB
                 Con_P.CBtipInd.SelectedIndex = ml
                 If ml > -1 Then Con_P.CBtipInd.Enabled = False
             Else
-                Con_P.CBtipInd.SelectedIndex = -1
+                Con_P.CBtipInd.Text = ""
             End If
 
             ' This runs after class and type are set because the parameter list is filtered by
@@ -683,7 +683,7 @@ Module ModuleDB
                 Con_L.CBclaInd.SelectedIndex = ml
                 If ml > -1 Then Con_L.CBclaInd.Enabled = False
             Else
-                Con_L.CBclaInd.SelectedIndex = -1
+                Con_L.CBclaInd.Text = ""
             End If
             'inserimento valori dipo indagine
             caricaCBtipInd()
@@ -695,7 +695,7 @@ Module ModuleDB
                 Con_L.CBtipInd.SelectedIndex = ml
                 If ml > -1 Then Con_L.CBtipInd.Enabled = False
             Else
-                Con_L.CBtipInd.SelectedIndex = -1
+                Con_L.CBtipInd.Text = ""
             End If
 
             caricaCBtipPar()
@@ -733,7 +733,7 @@ Module ModuleDB
                 If ml > -1 Then Con_P.CBtipPar.Enabled = False
                 Con_P.umis.Text = u_mis("P")
             Else
-                Con_P.CBtipPar.SelectedIndex = -1
+                Con_P.CBtipPar.Text = ""
             End If
             ' Types "L" and "LID" take their value from the lithology list instead of free text,
             ' so the combo replaces the text box.
@@ -747,7 +747,7 @@ Module ModuleDB
                     Con_P.CBvalore.SelectedIndex = ml
 
                 Else
-                    Con_P.CBvalore.SelectedIndex = -1
+                    Con_P.CBvalore.Text = ""
                 End If
             Else
                 Con_P.CBvalore.Visible = False
@@ -764,7 +764,7 @@ Module ModuleDB
                 Con_P.CBattmis.DisplayMember = "des_aff_mis"
                 Con_P.CBattmis.SelectedIndex = ml
             Else
-                Con_P.CBattmis.SelectedIndex = -1
+                Con_P.CBattmis.Text = ""
             End If
 
             If Con_P.data_par.Text <> "" Then
@@ -786,7 +786,7 @@ Module ModuleDB
                 If ml > -1 Then Con_L.CBtipPar.Enabled = False
                 Con_L.umis.Text = u_mis("L")
             Else
-                Con_L.CBtipPar.SelectedIndex = -1
+                Con_L.CBtipPar.Text = ""
             End If
             If Con_L.tipo_par.Text = "L" Or Con_L.tipo_par.Text = "LID" Then
                 Con_L.CBvalore.Visible = True
@@ -798,7 +798,7 @@ Module ModuleDB
                     Con_L.CBvalore.SelectedIndex = ml
 
                 Else
-                    Con_L.CBvalore.SelectedIndex = -1
+                    Con_L.CBvalore.Text = ""
                 End If
             Else
                 Con_L.CBvalore.Visible = False
@@ -813,7 +813,7 @@ Module ModuleDB
                 Con_L.CBattmis.DisplayMember = "des_aff_mis"
                 Con_L.CBattmis.SelectedIndex = ml
             Else
-                Con_L.CBattmis.SelectedIndex = -1
+                Con_L.CBattmis.Text = ""
             End If
 
             If Con_L.data_par.Text <> "" Then

@@ -47,7 +47,7 @@ Public Class ConPTests
         f = P.Forms.Con_P
         Uguale("058120P1|058120P2", String.Join("|", f.LBsiti.Items.Cast(Of String)), "siti")
         f.LBsiti.SelectedIndex = 1
-        Uguale("Via della Scafa 7||", f.indirizzo.Text & "|" & f.mod_identcoord.Text & "|" & f.CBmodcoor.Text, "secondo sito")
+        Uguale("Via della Scafa 7|||", String.Join("|", f.indirizzo.Text, f.mod_identcoord.Text, f.CBmodcoor.Text, f.CBmodquo.Text), "secondo sito")
         f.LBsiti.SelectedIndex = 0
         Uguale("Via del Porto 1|12,25|GPS|Rilievo GPS|DTM|Da DTM", String.Join("|", f.indirizzo.Text, f.coord_x.Text, f.mod_identcoord.Text, f.CBmodcoor.Text, f.modo_quota.Text, f.CBmodquo.Text), "sito")
         Uguale("058120P1I1", String.Join("|", f.LBinda.Items.Cast(Of String)), "indagini")
