@@ -15,6 +15,12 @@ Public Class Con_L
         If myPL = "P" Then carica_form()
     End Sub
 
+    ' Closing validates the boxes: an empty number that does not fit its column must not keep the
+    ' form open.
+    Private Sub Con_L_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = False
+    End Sub
+
     Private Sub carica_form()
         myPL = "L"
         OpenDB()

@@ -15,6 +15,12 @@ Public Class Con_P
         If myPL = "L" Then carica_form()
     End Sub
 
+    ' Closing validates the boxes: an empty number that does not fit its column must not keep the
+    ' form open.
+    Private Sub Con_P_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = False
+    End Sub
+
     Private Sub carica_form()
         myPL = "P"
         OpenDB()

@@ -31,6 +31,7 @@ Public Class ConLTests
         f.note_sito.Text = "Profilo lungo la costa"
         f.BTTsalva_sito.PerformClick()
         f.Close()
+        Uguale(True, f.IsDisposed, "chiusa")
 
         P.Forms.main.TSBsito_L.PerformClick()
         f = P.Forms.Con_L

@@ -42,6 +42,7 @@ Public Class ConPTests
         f.indirizzo.Text = "Via della Scafa 7"
         f.BTTsalva_sito.PerformClick()
         f.Close()
+        Uguale(True, f.IsDisposed, "chiusa")
 
         P.Forms.main.TSBsito_P.PerformClick()
         f = P.Forms.Con_P
