@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' Point sites, their investigations, parameters and curves. The work is done by the routines of
 ''' ModuleDB with myPL = "P"; inuller = 1 marks changes made by code, which the handlers ignore.
@@ -176,9 +174,7 @@ Public Class Con_P
 
     '*** Salvataggio di ogni livello con il suo adapter
     Private Sub BTTsalva_sito_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_sito.Click
-        scrivi_campi(bs_siti)
-        cmdB_siti = New OleDbCommandBuilder(da_siti)
-        da_siti.Update(ds_siti, bs_siti.DataMember)
+        salva_livello(bs_siti, ds_siti, da_siti, cmdB_siti)
         carica_lista_siti(0)
         inuller = 0
     End Sub
@@ -187,9 +183,7 @@ Public Class Con_P
         Dim mycheck As Boolean
         check_top_bottom(mycheck, "P", CBclaInd.Text, CBtipInd.Text)
         If mycheck Then Exit Sub
-        scrivi_campi(bs_inda)
-        cmdB_inda = New OleDbCommandBuilder(da_inda)
-        da_inda.Update(ds_inda, bs_inda.DataMember)
+        salva_livello(bs_inda, ds_inda, da_inda, cmdB_inda)
         carica_lista_inda(0)
         inuller = 0
     End Sub
@@ -200,17 +194,13 @@ Public Class Con_P
         If mycheck Then Exit Sub
         check_top_bottom(mycheck, "P", CBclaInd.Text, CBtipInd.Text, CBtipPar.Text)
         If mycheck Then Exit Sub
-        scrivi_campi(bs_para)
-        cmdB_para = New OleDbCommandBuilder(da_para)
-        da_para.Update(ds_para, bs_para.DataMember)
+        salva_livello(bs_para, ds_para, da_para, cmdB_para)
         carica_lista_para(0)
         inuller = 0
     End Sub
 
     Private Sub BTTsalva_curv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTsalva_curv.Click
-        scrivi_campi(bs_curv)
-        cmdB_curv = New OleDbCommandBuilder(da_curv)
-        da_curv.Update(ds_curv, bs_curv.DataMember)
+        salva_livello(bs_curv, ds_curv, da_curv, cmdB_curv)
         carica_lista_curve(0)
         inuller = 0
     End Sub

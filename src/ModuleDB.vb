@@ -153,10 +153,11 @@ Module ModuleDB
     End Sub
 
     ''' <summary>
-    ''' Writes the boxes bound to bs, typed or filled by code, into its current row and ends the edit.
-    ''' A box whose text does not fit its column, such as an empty number, leaves the column as it is.
+    ''' Saves a level: writes the boxes bound to bs, typed or filled by code, into its current row,
+    ''' then writes the level's table through its adapter and the command builder cmdB. A box whose
+    ''' text does not fit its column, such as an empty number, leaves the column as it is.
     ''' </summary>
-    Public Sub scrivi_campi(ByVal bs As BindingSource)
+    Public Sub salva_livello(ByVal bs As BindingSource, ByVal ds As DataSet, ByVal da As OleDbDataAdapter, ByRef cmdB As OleDbCommandBuilder)
         For Each b As Binding In bs.CurrencyManager.Bindings
             Try
                 b.WriteValue()
@@ -164,6 +165,8 @@ Module ModuleDB
             End Try
         Next
         bs.EndEdit()
+        cmdB = New OleDbCommandBuilder(da)
+        da.Update(ds, bs.DataMember)
     End Sub
 
     ''' <summary>
