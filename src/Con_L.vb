@@ -125,6 +125,9 @@ Public Class Con_L
         bs_siti.MoveLast()
         carica_pkey_spu()
         set_sitip_obj()
+        set_inda()
+        carica_lista_inda(0)
+        carica_para()
         Panel1.Enabled = True
         inuller = 0
     End Sub
@@ -134,6 +137,7 @@ Public Class Con_L
         bs_inda.MoveLast()
         carica_pkey_indpu()
         set_indap_obj()
+        carica_para()
         Panel3.Enabled = True
         inuller = 0
     End Sub

@@ -142,6 +142,9 @@ Public Class Con_P
         bs_siti.MoveLast()
         carica_pkey_spu()
         set_sitip_obj()
+        set_inda()
+        carica_lista_inda(0)
+        carica_para()
         Panel1.Enabled = True
         inuller = 0
     End Sub
@@ -151,6 +154,7 @@ Public Class Con_P
         bs_inda.MoveLast()
         carica_pkey_indpu()
         set_indap_obj()
+        carica_para()
         Panel3.Enabled = True
         inuller = 0
     End Sub
@@ -160,6 +164,7 @@ Public Class Con_P
         bs_para.MoveLast()
         carica_pkey_parpu()
         set_parap_obj()
+        carica_curve()
         Panel4.Enabled = True
         inuller = 0
     End Sub

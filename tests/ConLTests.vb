@@ -26,10 +26,22 @@ Public Class ConLTests
         f.pprof_top.Text = "0"
         f.pprof_bot.Text = "15"
         f.BTTsalva_para.PerformClick()
+        f.BTTnuovo_inda.PerformClick()
+        Uguale(0, f.LBpara.Items.Count, "parametri di un'indagine nuova")
+        f.id_indpu.Text = "058120L1I2"
+        Scegli(f.CBclaInd, "Indagine geofisica")
+        Scegli(f.CBtipInd, "MASW")
+        f.BTTsalva_inda.PerformClick()
         f.BTTnuovo_sito.PerformClick()
         Uguale("058120L2", f.id_spu.Text)
+        Uguale("0|0", f.LBinda.Items.Count & "|" & f.LBpara.Items.Count, "sotto un sito nuovo")
         f.note_sito.Text = "Profilo lungo la costa"
         f.BTTsalva_sito.PerformClick()
+        f.BTTnuovo_inda.PerformClick()
+        f.id_indpu.Text = "058120L2I1"
+        Scegli(f.CBclaInd, "Indagine geofisica")
+        Scegli(f.CBtipInd, "Sismica a rifrazione")
+        f.BTTsalva_inda.PerformClick()
         f.Close()
         Uguale(True, f.IsDisposed, "chiusa")
 
@@ -38,9 +50,10 @@ Public Class ConLTests
         Uguale("058120L1|058120L2", String.Join("|", f.LBsiti.Items.Cast(Of String)), "siti")
         f.LBsiti.SelectedIndex = 1
         Uguale("Profilo lungo la costa", f.note_sito.Text)
+        Uguale("058120L2I1", String.Join("|", f.LBinda.Items.Cast(Of String)), "indagini del secondo sito")
         f.LBsiti.SelectedIndex = 0
         Uguale("12,21|12,23|4|CTR|Da cartografia", String.Join("|", f.coord_x.Text, f.bcoord_x.Text, f.bquota_slm.Text, f.mod_identcoord.Text, f.CBmodcoor.Text), "sito")
-        Uguale("058120L1I1", String.Join("|", f.LBinda.Items.Cast(Of String)), "indagini")
+        Uguale("058120L1I1|058120L1I2", String.Join("|", f.LBinda.Items.Cast(Of String)), "indagini")
         Uguale("SG|Indagine geofisica|SR|Sismica a rifrazione", String.Join("|", f.classe_ind.Text, f.CBclaInd.Text, f.tipo_ind.Text, f.CBtipInd.Text), "indagine")
         Uguale("058120L1I1VP", String.Join("|", f.LBpara.Items.Cast(Of String)), "parametri")
         Uguale("VP|Velocità onde P|1800|m/s|15", String.Join("|", f.tipo_par.Text, f.CBtipPar.Text, f.valore.Text, f.umis.Text, f.pprof_bot.Text), "parametro")

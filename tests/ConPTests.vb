@@ -37,10 +37,24 @@ Public Class ConPTests
         f.varx.Text = "1,5"
         f.vary.Text = "0,8"
         f.BTTsalva_curv.PerformClick()
+        f.BTTnuovo_para.PerformClick()
+        Uguale(0, f.LBCurve.Items.Count, "curve di un parametro nuovo")
+        f.BTTnuovo_inda.PerformClick()
+        Uguale("0|0", f.LBpara.Items.Count & "|" & f.LBCurve.Items.Count, "sotto un'indagine nuova")
+        f.id_indpu.Text = "058120P1I2"
+        Scegli(f.CBclaInd, "Indagine idrogeologica")
+        Scegli(f.CBtipInd, "Piezometrica")
+        f.BTTsalva_inda.PerformClick()
         f.BTTnuovo_sito.PerformClick()
         Uguale("058120P2", f.id_spu.Text)
+        Uguale("0|0|0", String.Join("|", f.LBinda.Items.Count, f.LBpara.Items.Count, f.LBCurve.Items.Count), "sotto un sito nuovo")
         f.indirizzo.Text = "Via della Scafa 7"
         f.BTTsalva_sito.PerformClick()
+        f.BTTnuovo_inda.PerformClick()
+        f.id_indpu.Text = "058120P2I1"
+        Scegli(f.CBclaInd, "Indagine idrogeologica")
+        Scegli(f.CBtipInd, "Piezometrica")
+        f.BTTsalva_inda.PerformClick()
         f.Close()
         Uguale(True, f.IsDisposed, "chiusa")
 
@@ -49,9 +63,10 @@ Public Class ConPTests
         Uguale("058120P1|058120P2", String.Join("|", f.LBsiti.Items.Cast(Of String)), "siti")
         f.LBsiti.SelectedIndex = 1
         Uguale("Via della Scafa 7|||", String.Join("|", f.indirizzo.Text, f.mod_identcoord.Text, f.CBmodcoor.Text, f.CBmodquo.Text), "secondo sito")
+        Uguale("058120P2I1", String.Join("|", f.LBinda.Items.Cast(Of String)), "indagini del secondo sito")
         f.LBsiti.SelectedIndex = 0
         Uguale("Via del Porto 1|12,25|GPS|Rilievo GPS|DTM|Da DTM", String.Join("|", f.indirizzo.Text, f.coord_x.Text, f.mod_identcoord.Text, f.CBmodcoor.Text, f.modo_quota.Text, f.CBmodquo.Text), "sito")
-        Uguale("058120P1I1", String.Join("|", f.LBinda.Items.Cast(Of String)), "indagini")
+        Uguale("058120P1I1|058120P1I2", String.Join("|", f.LBinda.Items.Cast(Of String)), "indagini")
         Uguale("S|Sondaggio|SD|Sondaggio a carotaggio continuo|30", String.Join("|", f.classe_ind.Text, f.CBclaInd.Text, f.tipo_ind.Text, f.CBtipInd.Text, f.prof_bot.Text), "indagine")
         Uguale("058120P1I1L|058120P1I1VS", String.Join("|", f.LBpara.Items.Cast(Of String)), "parametri")
         Uguale("L|Litologia|SA|Sabbia|True", String.Join("|", f.tipo_par.Text, f.CBtipPar.Text, f.valore.Text, f.CBvalore.Text, f.CBvalore.Visible), "litologia")
