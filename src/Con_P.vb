@@ -29,10 +29,14 @@ Public Class Con_P
         caricaCBattmis()
         set_siti()
         carica_lista_siti(0)
+        carica_inda()
+        inuller = 0
+    End Sub
+
+    Private Sub carica_inda()
         set_inda()
         carica_lista_inda(0)
         carica_para()
-        inuller = 0
     End Sub
 
     Private Sub carica_para()
@@ -51,9 +55,7 @@ Public Class Con_P
         If inuller <> 0 Or LBsiti.SelectedIndex < 0 Then Exit Sub
         bs_siti.Position = bs_siti.Find("id_spu", LBsiti.Text)
         set_sitip_obj()
-        set_inda()
-        carica_lista_inda(0)
-        carica_para()
+        carica_inda()
         inuller = 0
     End Sub
 
@@ -142,9 +144,7 @@ Public Class Con_P
         bs_siti.MoveLast()
         carica_pkey_spu()
         set_sitip_obj()
-        set_inda()
-        carica_lista_inda(0)
-        carica_para()
+        carica_inda()
         Panel1.Enabled = True
         inuller = 0
     End Sub
