@@ -33,10 +33,9 @@ Public Class Metadati
         myqcoord = "Select * from ANA_Comuni where codISTATcom = '" + Replace(mycom, "'", "''") + "' and codISTATpro = '" + Replace(mypro, "'", "''") + "'"
         seleDB(myqcoord)
         ' Columns 7 to 10 are read as west, east, south and north. The extent is filled only when
-        ' the west column is not Null.
+        ' the municipality has a row and its west column is not Null.
         If myobjreader.FieldCount = 11 Then
-            myobjreader.Read()
-            If IsDBNull(myobjreader.GetValue(7)) = False Then
+            If myobjreader.Read() AndAlso IsDBNull(myobjreader.GetValue(7)) = False Then
                 tbestO.Text = myobjreader.GetValue(7).ToString
                 tbestE.Text = myobjreader.GetValue(8).ToString
                 tbestS.Text = myobjreader.GetValue(9).ToString
@@ -404,11 +403,7 @@ Public Class Metadati
         End If
     End Sub
 
-    ''' <summary>
-    ''' This check runs on every text change, including the assignments from FillCoords and
-    ''' caricaMeta, rather than on Leave. The focus move in TSBsav_Click does not trigger it.
-    ''' </summary>
-    Private Sub tbestN_TextChanged(sender As Object, e As EventArgs) Handles tbestN.TextChanged
+    Private Sub tbestN_Leave(sender As Object, e As EventArgs) Handles tbestN.Leave
         If tbestN.Text <> "" Then
             If IsNumeric(tbestN.Text) = True Then
                 tbestN.Text = una_vir(tbestN.Text)

@@ -53,6 +53,9 @@ Public Class MetadatiTests
                     End Sub)
         Uguale("", Record())
         ConMetadati(Sub(f) Uguale("12,13", f.tbestO.Text, "ovest"))
+        ' A municipality that the database's own list lacks leaves the extent empty.
+        SoftMS.seleDB("DELETE FROM ANA_Comuni WHERE CodISTATCom = '120'")
+        ConMetadati(Sub(f) Uguale("", f.tbestO.Text, "ovest senza comune"))
     End Sub
 
     ' A number typed with a decimal comma is stored as that number; text that is no number is refused
@@ -73,6 +76,16 @@ Public Class MetadatiTests
                         f.TSBsav.PerformClick()
                     End Sub)
         Uguale("058120M1;;;;12,13;12,875;" & oggi, Record())
+        ' A sign typed first is no error while the number is still being typed.
+        ConMetadati(Sub(f)
+                        f.tbestN.Focus()
+                        f.tbestN.Text = "-"
+                        Uguale("-", f.tbestN.Text, "nord mentre si scrive")
+                        f.tbestN.Text = "-5"
+                        f.TSBsav.PerformClick()
+                    End Sub)
+        ConMetadati(Sub(f) Uguale("-5", f.tbestN.Text, "nord"))
+        Uguale(1, Messaggi.Count, "messaggi")
     End Sub
 
 End Class
