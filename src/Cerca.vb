@@ -28,6 +28,7 @@ Public Class Cerca
             myobjconn.Open()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            currdb = memcurrdb
             Exit Sub
         End Try
 
@@ -56,6 +57,7 @@ Public Class Cerca
                         ' BTTvisualizza_Click depend on this layout.
                         CBdb.Items.Add(myreader.GetValue(0) & " " & myreader.GetValue(1) & ", " & Mid(file, InStr(file, "CdI_Tabelle_"), 22))
                     End While
+                    myreader.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 End Try
