@@ -1465,21 +1465,18 @@ Module ModuleDB
 
         ' These literals use double quotes, so embedded double quotes are doubled.
         myquery = "Select sig_classe_indagine from des_classe_indagine where des_classe_indagine = """ & Replace(cla01, """", """""") & """;"
-        If seleDB(myquery) Then
-            myobjreader.Read()
+        If seleDB(myquery) AndAlso myobjreader.Read() Then
             mysigcla = myobjreader.GetString(0)
         End If
 
         myquery = "Select sig_tipo_indagine from des_tipo_indagine where des_tipo_indagine = """ & Replace(tip01, """", """""") & """;"
-        If seleDB(myquery) Then
-            myobjreader.Read()
+        If seleDB(myquery) AndAlso myobjreader.Read() Then
             mysigtip = myobjreader.GetString(0)
         End If
 
         If par01 <> "" Then
             myquery = "Select tipo_par from des_parametri where descr_par = """ & Replace(par01, """", """""") & """;"
-            If seleDB(myquery) Then
-                myobjreader.Read()
+            If seleDB(myquery) AndAlso myobjreader.Read() Then
                 mysigpar = myobjreader.GetString(0)
             End If
         End If
@@ -1489,11 +1486,11 @@ Module ModuleDB
         If par01 <> "" Then
             myquery = "Select top_bottom_par from ana_parametri where id_gen = """ & Replace(gen01, """", """""") & """ and id_cla = """ & Replace(mysigcla, """", """""") & """ and id_tip = """ & Replace(mysigtip, """", """""") & """ and id_par = """ & Replace(mysigpar, """", """""") & """;"
         End If
-        If seleDB(myquery) Then
-            myobjreader.Read()
+        If seleDB(myquery) AndAlso myobjreader.Read() Then
             myobb = myobjreader.GetValue(0)
         End If
-        ' myobb stays False when seleDB reports failure, and then no depth is required.
+        ' myobb stays False when seleDB reports failure or no row matches, and then no depth is
+        ' required.
         If myobb Then
             If gen01 = "P" Then
                 If par01 = "" Then

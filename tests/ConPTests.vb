@@ -92,7 +92,7 @@ Public Class ConPTests
     End Function
 
     ' Sondaggio/carotaggio needs both investigation depths and, for Litologia, both parameter
-    ' depths; Velocità onde S and the piezometric investigation need none.
+    ' depths; Velocità onde S, the piezometric investigation and one with no class need none.
     Public Sub ProfonditaObbligatorie()
         Dim f = SitoSalvato()
         f.BTTnuovo_inda.PerformClick()
@@ -122,6 +122,11 @@ Public Class ConPTests
         Scegli(f.CBtipInd, "Piezometrica")
         f.BTTsalva_inda.PerformClick()
         Uguale(2, Conta("Indagini_puntuali"), "indagine senza profondità")
+        ' With no class chosen no depth is required either.
+        f.BTTnuovo_inda.PerformClick()
+        f.id_indpu.Text = "I3"
+        f.BTTsalva_inda.PerformClick()
+        Uguale(3, Conta("Indagini_puntuali"), "indagine senza classe")
         Uguale(1, Messaggi.Count, "messaggi")
     End Sub
 
