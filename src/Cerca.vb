@@ -170,9 +170,9 @@ Public Class Cerca
         ' inuller = 1 makes the CBdb change handler ignore the CBdb.Text reset, so the codes just
         ' filled in are kept.
         inuller = 1
-        ' If a listed database starts with "Provincia Comune", it is opened; otherwise a new one
+        ' If a listed database starts with "Provincia Comune,", it is opened; otherwise a new one
         ' is generated.
-        If CBdb.FindString(CMBprovincia.Text & " " & CMBcomune.Text) > -1 Then
+        If CBdb.FindString(CMBprovincia.Text & " " & CMBcomune.Text & ",") > -1 Then
             CercaCosa = "Seleziona"
         Else
             CercaCosa = "Genera"

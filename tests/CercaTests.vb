@@ -22,6 +22,25 @@ Public Class CercaTests
         Uguale("Provincia: Roma", m.tsl2.Text)
         Uguale("Comune: Fiumicino", m.tsl3.Text)
         Uguale(True, m.tsl3.Visible And m.TSBsito_P.Visible And m.TSBsito_L.Visible And m.TSMeta.Enabled And m.TSinsSP.Enabled, "comandi")
+        ' A municipality whose name begins that of one already listed gets its own database.
+        SuTabelle("INSERT INTO ANA_Comuni (CodISTAT, CodISTATReg, CodISTATPro, CodISTATCom, Regione, Provincia, Comune) VALUES ('12058998', '12', '058', '998', 'Lazio', 'Roma', 'Fiumi')")
+        Try
+            ScegliComune("Lazio", "Roma", "Fiumi")
+        Finally
+            SuTabelle("DELETE FROM ANA_Comuni WHERE CodISTAT = '12058998'")
+        End Try
+        Uguale(True, IO.File.Exists(IO.Path.Combine(cartella, "CdI_Tabelle_058998.mdb")), "file di Fiumi")
+        Uguale("Comune: Fiumi", m.tsl3.Text)
+    End Sub
+
+    ' Runs sql on the lookup database beside the program.
+    Private Sub SuTabelle(ByVal sql As String)
+        Dim corrente As String = SoftMS.currdb
+        SoftMS.currdb = "CdI_Tabelle.mdb"
+        SoftMS.OpenDB()
+        SoftMS.seleDB(sql)
+        SoftMS.myobjconn.Close()
+        SoftMS.currdb = corrente
     End Sub
 
     Public Sub BancaDatiElencataSiRiapre()
