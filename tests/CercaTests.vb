@@ -23,20 +23,20 @@ Public Class CercaTests
         Uguale("Comune: Fiumicino", m.tsl3.Text)
         Uguale(True, m.tsl3.Visible And m.TSBsito_P.Visible And m.TSBsito_L.Visible And m.TSMeta.Enabled And m.TSinsSP.Enabled, "comandi")
         ' A municipality whose name begins that of one already listed gets its own database.
-        SuTabelle("INSERT INTO ANA_Comuni (CodISTAT, CodISTATReg, CodISTATPro, CodISTATCom, Regione, Provincia, Comune) VALUES ('12058998', '12', '058', '998', 'Lazio', 'Roma', 'Fiumi')")
+        SuBancaDati("CdI_Tabelle.mdb", "INSERT INTO ANA_Comuni (CodISTAT, CodISTATReg, CodISTATPro, CodISTATCom, Regione, Provincia, Comune) VALUES ('12058998', '12', '058', '998', 'Lazio', 'Roma', 'Fiumi')")
         Try
             ScegliComune("Lazio", "Roma", "Fiumi")
         Finally
-            SuTabelle("DELETE FROM ANA_Comuni WHERE CodISTAT = '12058998'")
+            SuBancaDati("CdI_Tabelle.mdb", "DELETE FROM ANA_Comuni WHERE CodISTAT = '12058998'")
         End Try
         Uguale(True, IO.File.Exists(IO.Path.Combine(cartella, "CdI_Tabelle_058998.mdb")), "file di Fiumi")
         Uguale("Comune: Fiumi", m.tsl3.Text)
     End Sub
 
-    ' Runs sql on the lookup database beside the program.
-    Private Sub SuTabelle(ByVal sql As String)
+    ' Runs sql on the database file beside the program.
+    Private Sub SuBancaDati(ByVal file As String, ByVal sql As String)
         Dim corrente As String = SoftMS.currdb
-        SoftMS.currdb = "CdI_Tabelle.mdb"
+        SoftMS.currdb = file
         SoftMS.OpenDB()
         SoftMS.seleDB(sql)
         SoftMS.myobjconn.Close()
@@ -98,10 +98,7 @@ Public Class CercaTests
 
     Public Sub BancaDatiSenzaUnaTabella()
         IO.File.Copy(IO.Path.Combine(cartella, "CdI_Tabelle.mdb"), IO.Path.Combine(cartella, "CdI_Tabelle_057059.mdb"))
-        SoftMS.currdb = "CdI_Tabelle_057059.mdb"
-        SoftMS.OpenDB()
-        SoftMS.seleDB("DROP TABLE Curve")
-        SoftMS.currdb = "nd"
+        SuBancaDati("CdI_Tabelle_057059.mdb", "DROP TABLE Curve")
         ScegliDallaLista("Rieti Rieti, CdI_Tabelle_057059.mdb", "Database corrotto", "corrotto")
     End Sub
 
