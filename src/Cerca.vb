@@ -81,15 +81,15 @@ Public Class Cerca
 
     End Sub
 
-    Private Sub CMBregione_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBregione.DropDown
+    Private Sub CMBregione_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBregione.DropDown
         Riempe_tendine_da_DB_Comuni(1)
     End Sub
 
-    Private Sub CMBprovincia_Mouseclick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBprovincia.DropDown
+    Private Sub CMBprovincia_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBprovincia.DropDown
         Riempe_tendine_da_DB_Comuni(2)
     End Sub
 
-    Private Sub CMBcomune_mouseclick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBcomune.DropDown
+    Private Sub CMBcomune_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMBcomune.DropDown
         Riempe_tendine_da_DB_Comuni(3)
     End Sub
 
@@ -240,15 +240,15 @@ Public Class Cerca
     End Sub
 
     Private Sub BTTvisualizza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTTvisualizza.Click
-        Dim a As Integer = 0
+        Dim mypos As Integer = 0
 
         If CBdb.Text <> "" Then
 
-            a = InStr(CBdb.Text, "CdI_Tabelle_")
+            mypos = InStr(CBdb.Text, "CdI_Tabelle_")
 
             ' The 6 characters after the prefix are the province and municipality codes. When they
             ' equal the current mypro & mycom, nothing is reopened.
-            If Mid(CBdb.Text, a + 12, 6) = mypro & mycom Then
+            If Mid(CBdb.Text, mypos + 12, 6) = mypro & mycom Then
                 main.TSS_label.Text = "Il Comune selezionato è già quello corrente"
                 Me.Close()
                 Exit Sub
