@@ -1027,8 +1027,6 @@ Module ModuleDB
 
     Public Sub carica_pkey_spu()
         Dim myok As Boolean
-        Dim myexit As Integer
-        myexit = 0
         If myPL = "P" Then
             ' MAX + 1 gives the next key: with keys up to 41 the query returns 42. On an empty
             ' table MAX is Null, which is handled below as 1.
@@ -1083,8 +1081,8 @@ Module ModuleDB
 
     Public Sub carica_pkey_indpu()
         Dim myok As Boolean
-        Dim myiddv As Integer
-        myiddv = 0
+        Dim mynewkey As Integer
+        mynewkey = 0
         If myPL = "P" Then
             myok = seleDB("SELECT MAX (pkey_indpu) + 1 FROM Indagini_Puntuali")
         End If
@@ -1096,9 +1094,9 @@ Module ModuleDB
             Try
                 myobjreader.Read()
                 If IsDBNull(myobjreader.GetValue(0)) Then
-                    myiddv = 1
+                    mynewkey = 1
                 Else
-                    myiddv = CInt(myobjreader.GetValue(0))
+                    mynewkey = CInt(myobjreader.GetValue(0))
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -1109,12 +1107,12 @@ Module ModuleDB
 
 
         If myPL = "P" Then
-            Con_P.pkey_indpu.Text = Str(myiddv)
+            Con_P.pkey_indpu.Text = Str(mynewkey)
             ' The new investigation takes the key of the site currently shown.
             Con_P.Ipkey_spu.Text = Con_P.pkey_spu.Text
             Con_P.data_ind.Text = "01/01/1900"
         ElseIf myPL = "L" Then
-            Con_L.pkey_indpu.Text = Str(myiddv)
+            Con_L.pkey_indpu.Text = Str(mynewkey)
             Con_L.Ipkey_spu.Text = Con_L.pkey_spu.Text
             Con_L.data_ind.Text = "01/01/1900"
         End If
@@ -1123,8 +1121,8 @@ Module ModuleDB
 
     Public Sub carica_pkey_parpu()
         Dim myok As Boolean
-        Dim myiddv As Integer
-        myiddv = 0
+        Dim mynewkey As Integer
+        mynewkey = 0
         If myPL = "P" Then
             myok = seleDB("SELECT MAX (pkey_parpu) + 1 FROM Parametri_Puntuali")
         End If
@@ -1136,9 +1134,9 @@ Module ModuleDB
             Try
                 myobjreader.Read()
                 If IsDBNull(myobjreader.GetValue(0)) Then
-                    myiddv = 1
+                    mynewkey = 1
                 Else
-                    myiddv = CInt(myobjreader.GetValue(0))
+                    mynewkey = CInt(myobjreader.GetValue(0))
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -1149,11 +1147,11 @@ Module ModuleDB
 
 
         If myPL = "P" Then
-            Con_P.pkey_parpu.Text = Str(myiddv)
+            Con_P.pkey_parpu.Text = Str(mynewkey)
             Con_P.Ppkey_indpu.Text = Con_P.pkey_indpu.Text
             Con_P.data_par.Text = "01/01/1900"
         ElseIf myPL = "L" Then
-            Con_L.pkey_parpu.Text = Str(myiddv)
+            Con_L.pkey_parpu.Text = Str(mynewkey)
             Con_L.Ppkey_indpu.Text = Con_L.pkey_indpu.Text
             Con_L.data_par.Text = "01/01/1900"
         End If
@@ -1161,17 +1159,17 @@ Module ModuleDB
 
     Public Sub carica_pkey_curve()
         Dim myok As Boolean
-        Dim myiddc As Integer
-        myiddc = 0
+        Dim mynewkey As Integer
+        mynewkey = 0
         inuller = 1
         myok = seleDB("SELECT MAX (pkey_curve) + 1 FROM Curve")
         If myok Then
             Try
                 myobjreader.Read()
                 If IsDBNull(myobjreader.GetValue(0)) Then
-                    myiddc = 1
+                    mynewkey = 1
                 Else
-                    myiddc = CInt(myobjreader.GetValue(0))
+                    mynewkey = CInt(myobjreader.GetValue(0))
                 End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -1180,7 +1178,7 @@ Module ModuleDB
         End If
         myobjconn.Close()
 
-        Con_P.pkey_curve.Text = Str(myiddc)
+        Con_P.pkey_curve.Text = Str(mynewkey)
         ' The new curve takes the key of the parameter currently shown.
         Con_P.Cpkey_parpu.Text = Con_P.pkey_parpu.Text
     End Sub
