@@ -255,27 +255,27 @@ Public Class Metadati
                 If tbestO.Text = "" Then
                     myq = myq + ", Null"
                 Else
-                    myq = myq + ", " + tovaldot(tbestO.Text) + ""
+                    myq = myq + ", " + tovaldot(tbestO.Text)
                 End If
                 If tbestE.Text = "" Then
                     myq = myq + ", Null"
                 Else
-                    myq = myq + ", " + tovaldot(tbestE.Text) + ""
+                    myq = myq + ", " + tovaldot(tbestE.Text)
                 End If
                 If tbestS.Text = "" Then
                     myq = myq + ", Null"
                 Else
-                    myq = myq + ", " + tovaldot(tbestS.Text) + ""
+                    myq = myq + ", " + tovaldot(tbestS.Text)
                 End If
                 If tbestN.Text = "" Then
                     myq = myq + ", Null"
                 Else
-                    myq = myq + ", " + tovaldot(tbestN.Text) + ""
+                    myq = myq + ", " + tovaldot(tbestN.Text)
                 End If
                 If tbprec.Text = "" Then
                     myq = myq + ", Null"
                 Else
-                    myq = myq + ", " + tovaldot(tbprec.Text) + ""
+                    myq = myq + ", " + tovaldot(tbprec.Text)
                 End If
                 myq = myq + "," + Chr(34) + sqlstr(tbgene.Text) + Chr(34)
                 myq = myq + ");"
